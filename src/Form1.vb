@@ -66,15 +66,15 @@ Public Class Form1
         CheckBox4.Checked = False
         CheckBox5.Checked = False
         CheckBox6.Checked = False
-        lblLizenznehmer.Text = ""
+        txtLizenznehmer.Text = ""
         ckeygen.Read_LicenseFile("")
         txtKeyCode.Text = ""
         txtLizenznehmer.Text = ckeygen.Lizenznahmer
-        txtSN.Text = ckeygen.Seriennummer
         txtProductName.Text = ckeygen.Produktname
         ' If this text matches a preset, the selection handler runs and refills the fields from
         ' that preset; the lines after this reapply the file's values.
         ComboBox1.Text = ckeygen.Produktname
+        txtSN.Text = ckeygen.Seriennummer
         DateTimePicker1.Value = ckeygen.Gueltigbis
         txtLizenzgeber.Text = ckeygen.Lizenzgeber
         lblclasskey.Text = ckeygen.KeyCode
