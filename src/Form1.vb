@@ -119,7 +119,6 @@ Public Class Form1
         Dim ds As New DataSet
         ds.Tables.Add(dt)
         ds.WriteXml("K:\keygendata.xml")
-        Return
 
     End Sub
 
