@@ -6,7 +6,7 @@ Public Class Form1
     ''' Stays True until the preset list is filled, so adding items does not run the selection
     ''' handler against half-loaded data.
     ''' </summary>
-    Dim OnLoad As Boolean = True
+    Dim IsLoading As Boolean = True
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Tables(0) must exist in this file; its first column is the preset name shown in
@@ -16,7 +16,7 @@ Public Class Form1
         For Each dw As DataRow In ds.Tables(0).Rows
             ComboBox1.Items.Add(dw(0))
         Next
-        OnLoad = False
+        IsLoading = False
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -123,7 +123,7 @@ Public Class Form1
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        If OnLoad = True Then Return
+        If IsLoading = True Then Return
         For Each dw As DataRow In ds.Tables(0).Rows
             ' Every row with a matching name is applied, so with duplicate names the last row
             ' wins.
